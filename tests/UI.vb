@@ -4,8 +4,9 @@
 Friend Module UI
 
 	''' <summary>
-	''' Each window that opens modally is handed, in turn, to the next handler; the handler
-	''' closes it. Returns the list that the message boxes' texts are added to.
+	''' Each window that opens modally and waits for the user (a message box, a file dialog; not the
+	''' RunningDialog, which closes by itself) is handed, in turn, to the next handler, which
+	''' answers it. Returns the list that the message boxes' texts are added to.
 	''' </summary>
 	Friend Function Answer(ParamArray handlers() As Action(Of Form)) As List(Of String)
 		Dim texts As New List(Of String)
@@ -15,12 +16,14 @@ Friend Module UI
 		AddHandler timer.Tick,
 			Sub()
 				For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-					If known.Contains(f) OrElse Not f.Modal Then Continue For
+					If known.Contains(f) OrElse Not f.Modal OrElse TypeOf f Is RunningDialog Then Continue For
 					known.Add(f)
 					Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
 					If field IsNot Nothing Then texts.Add(CStr(field.GetValue(f)))
-					If queue.Count = 0 Then timer.Stop() : Return
-					queue.Dequeue()(f)
+					Dim handler = queue.Dequeue()
+					If queue.Count = 0 Then timer.Stop()
+					handler(f)
+					Return
 				Next
 			End Sub
 		timer.Start()
