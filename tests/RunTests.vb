@@ -1,0 +1,72 @@
+Public Class RunTests
+
+	Private ReadOnly dir As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+
+	' 入力ファイルを作ってリストに追加したフォームを開く
+	Private Function OpenWithRows(ByVal contents As Dictionary(Of String, String)) As SHAKE3DForm
+		For Each kv In contents
+			IO.File.WriteAllText(IO.Path.Combine(dir, kv.Key), kv.Value)
+		Next
+		Dim form = OpenBehindCheck()
+		Answer(Choose(contents.Keys.Select(Function(n) IO.Path.Combine(dir, n)).ToArray()))
+		form.AddFileButton.PerformClick()
+		Return form
+	End Function
+
+	Private Shared Function Results(ByVal form As SHAKE3DForm) As String()
+		Return form.InputFileListView.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray()
+	End Function
+
+	<Fact>
+	Public Sub RunShowsEachRowsResultAndTheFinalMessage()
+		Dim form = OpenWithRows(New Dictionary(Of String, String) From {{"a.ms3", "x"}, {"b c.ms3", "x"}, {"empty.ms3", ""}})
+		Dim texts = Answer(OK)
+		form.RunToolStripMenuItem.PerformClick()
+		Assert.Equal({"OK", "OK", "Error"}, Results(form))
+		Assert.Equal({"The run has finished."}, texts)
+		Assert.Equal("Re&run", form.RunButton.Text)
+		Assert.Equal("Re&run", form.RunToolStripMenuItem.Text)
+		form.Close()
+	End Sub
+
+	<Fact>
+	Public Sub CancelStopsTheRunAtTheCurrentRowAndTheNextRunWorks()
+		Dim form = OpenWithRows(New Dictionary(Of String, String) From {{"a.ms3", "x"}, {"b.ms3", "x"}, {"c.ms3", "x"}})
+		Answer(OK)
+		form.RunButton.PerformClick()
+		Assert.Equal({"OK", "OK", "OK"}, Results(form))
+
+		' b.ms3 becomes a named pipe: the solver waits on it until the test writes to it, so the
+		' RunningDialog is still open when Cancel is clicked.
+		Dim b = IO.Path.Combine(dir, "b.ms3")
+		IO.File.Delete(b)
+		Process.Start("mkfifo", """" & b & """").WaitForExit()
+		Dim timer As New Timer With {.Interval = 200}
+		AddHandler timer.Tick,
+			Sub()
+				For Each dlg In Application.OpenForms.OfType(Of RunningDialog).Where(Function(d) d.Visible AndAlso d.TextFileName.Text = b).ToArray()
+					timer.Stop()
+					dlg.Cancel_Button.PerformClick()
+				Next
+			End Sub
+		timer.Start()
+		Dim texts = Answer(OK)
+		form.RunButton.PerformClick()
+		Assert.Equal({"The run was cancelled."}, texts)
+		Assert.Equal({"OK", "", ""}, Results(form))
+
+		' Let the solver that was left waiting finish, then run again.
+		IO.File.WriteAllText(b, "x")
+		Dim sw = Stopwatch.StartNew()
+		Do While solvRtn = 200 AndAlso sw.ElapsedMilliseconds < 20000
+			Threading.Thread.Sleep(100)
+		Loop
+		IO.File.Delete(b)
+		IO.File.WriteAllText(b, "x")
+		Answer(OK)
+		form.RunButton.PerformClick()
+		Assert.Equal({"OK", "OK", "OK"}, Results(form))
+		form.Close()
+	End Sub
+
+End Class
