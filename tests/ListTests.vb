@@ -2,17 +2,6 @@ Imports System.Text
 
 Public Class ListTests
 
-	Private ReadOnly dir As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
-
-	' 入力ファイルを作る
-	Private Function MakeFiles(ParamArray names() As String) As String()
-		Dim paths = names.Select(Function(n) IO.Path.Combine(dir, n)).ToArray()
-		For Each p In paths
-			IO.File.WriteAllText(p, "x")
-		Next
-		Return paths
-	End Function
-
 	Private Shared Sub AssertEmptyListState(ByVal form As SHAKE3DForm)
 		Assert.Empty(form.InputFileListView.Items)
 		Assert.True(form.AddFileButton.Enabled AndAlso form.ReadListButton.Enabled)
@@ -21,7 +10,7 @@ Public Class ListTests
 
 	<Fact>
 	Public Sub AddFilesAddsRowsAndEnablesTheListControls()
-		Dim files = MakeFiles("a.ms3", "b.ms3")
+		Dim files = MakeFiles(("a.ms3", "x"), ("b.ms3", "x"))
 		Dim form = OpenBehindCheck()
 
 		Dim dialogs As New List(Of String)
@@ -44,7 +33,7 @@ Public Class ListTests
 
 	<Fact>
 	Public Sub ReadListReadsAShiftJisListSkippingBlankLinesAndTrimming()
-		Dim list = IO.Path.Combine(dir, "入力.lst")
+		Dim list = MakeFiles(("入力.lst", ""))(0)
 		IO.File.WriteAllText(list, "  C:\解析\地盤1.ms3  " & vbCrLf & vbCrLf & "   " & vbCrLf & "C:\解析\地盤2.ms3" & vbCrLf, Encoding.GetEncoding(932))
 		Dim form = OpenBehindCheck()
 		Answer(Choose(list))
@@ -56,10 +45,8 @@ Public Class ListTests
 
 	<Fact>
 	Public Sub DeleteRemovesTheSelectedRowsAndTheLastOneResetsTheControls()
-		Dim files = MakeFiles("a.ms3", "b.ms3", "c.ms3")
-		Dim form = OpenBehindCheck()
-		Answer(Choose(files))
-		form.AddFileButton.PerformClick()
+		Dim files = MakeFiles(("a.ms3", "x"), ("b.ms3", "x"), ("c.ms3", "x"))
+		Dim form = OpenWithRows(files)
 
 		form.InputFileListView.Items(0).Selected = True
 		form.InputFileListView.Items(2).Selected = True
@@ -75,10 +62,7 @@ Public Class ListTests
 
 	<Fact>
 	Public Sub ClearEmptiesTheList()
-		Dim files = MakeFiles("a.ms3", "b.ms3")
-		Dim form = OpenBehindCheck()
-		Answer(Choose(files))
-		form.AddFileButton.PerformClick()
+		Dim form = OpenWithRows(MakeFiles(("a.ms3", "x"), ("b.ms3", "x")))
 		form.ClearButton.PerformClick()
 		AssertEmptyListState(form)
 		form.Close()
@@ -86,11 +70,9 @@ Public Class ListTests
 
 	<Fact>
 	Public Sub OutputListWritesThePathsAndTheFileReadsBack()
-		Dim files = MakeFiles("a.ms3", "b c.ms3")
-		Dim list = IO.Path.Combine(dir, "out.lst")
-		Dim form = OpenBehindCheck()
-		Answer(Choose(files))
-		form.AddFileButton.PerformClick()
+		Dim files = MakeFiles(("a.ms3", "x"), ("b c.ms3", "x"))
+		Dim list = IO.Path.Combine(IO.Path.GetDirectoryName(files(0)), "out.lst")
+		Dim form = OpenWithRows(files)
 		Answer(Choose(list))
 		form.OutListToolStripMenuItem.PerformClick()
 		Assert.Equal(files, IO.File.ReadAllLines(list))

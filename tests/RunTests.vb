@@ -1,25 +1,12 @@
 Public Class RunTests
 
-	Private ReadOnly dir As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
-
-	' 入力ファイルを作ってリストに追加したフォームを開く
-	Private Function OpenWithRows(ByVal contents As Dictionary(Of String, String)) As SHAKE3DForm
-		For Each kv In contents
-			IO.File.WriteAllText(IO.Path.Combine(dir, kv.Key), kv.Value)
-		Next
-		Dim form = OpenBehindCheck()
-		Answer(Choose(contents.Keys.Select(Function(n) IO.Path.Combine(dir, n)).ToArray()))
-		form.AddFileButton.PerformClick()
-		Return form
-	End Function
-
 	Private Shared Function Results(ByVal form As SHAKE3DForm) As String()
 		Return form.InputFileListView.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray()
 	End Function
 
 	<Fact>
 	Public Sub RunShowsEachRowsResultAndTheFinalMessage()
-		Dim form = OpenWithRows(New Dictionary(Of String, String) From {{"a.ms3", "x"}, {"b c.ms3", "x"}, {"empty.ms3", ""}})
+		Dim form = OpenWithRows(MakeFiles(("a.ms3", "x"), ("b c.ms3", "x"), ("empty.ms3", "")))
 		Dim texts = Answer(OK)
 		form.RunToolStripMenuItem.PerformClick()
 		Assert.Equal({"OK", "OK", "Error"}, Results(form))
@@ -31,14 +18,15 @@ Public Class RunTests
 
 	<Fact>
 	Public Sub CancelStopsTheRunAtTheCurrentRowAndTheNextRunWorks()
-		Dim form = OpenWithRows(New Dictionary(Of String, String) From {{"a.ms3", "x"}, {"b.ms3", "x"}, {"c.ms3", "x"}})
+		Dim files = MakeFiles(("a.ms3", "x"), ("b.ms3", "x"), ("c.ms3", "x"))
+		Dim form = OpenWithRows(files)
 		Answer(OK)
 		form.RunButton.PerformClick()
 		Assert.Equal({"OK", "OK", "OK"}, Results(form))
 
 		' b.ms3 becomes a named pipe: the solver waits on it until the test writes to it, so the
 		' RunningDialog is still open when Cancel is clicked.
-		Dim b = IO.Path.Combine(dir, "b.ms3")
+		Dim b = files(1)
 		IO.File.Delete(b)
 		Process.Start("mkfifo", """" & b & """").WaitForExit()
 		Dim timer As New Timer With {.Interval = 200}

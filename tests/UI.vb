@@ -48,6 +48,23 @@ Friend Module UI
 		Return form
 	End Function
 
+	''' <summary>Opens the main form behind the check with the files added by the Add button.</summary>
+	Friend Function OpenWithRows(ParamArray paths() As String) As SHAKE3DForm
+		Dim form = OpenBehindCheck()
+		Answer(Choose(paths))
+		form.AddFileButton.PerformClick()
+		Return form
+	End Function
+
+	''' <summary>Writes the files (name, content) into a new folder and returns their paths.</summary>
+	Friend Function MakeFiles(ParamArray files() As (Name As String, Content As String)) As String()
+		Dim dir As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+		Return files.Select(Function(f)
+								IO.File.WriteAllText(IO.Path.Combine(dir, f.Name), f.Content)
+								Return IO.Path.Combine(dir, f.Name)
+							End Function).ToArray()
+	End Function
+
 	''' <summary>Closes a message box with OK.</summary>
 	Friend ReadOnly OK As Action(Of Form) = Sub(f) f.Close()
 
