@@ -24,8 +24,8 @@ Public Class RunningDialog
 
         Dim RunTimer As Threading.Timer  ' State,Period をNothing(C#でnull)にすることができるのはオブジェクト。Coutinueする。
         ' Due time 0 and period Infinite run RunTimerTick once, on a thread-pool thread, so the
-        ' solver runs without blocking the UI thread.
-        RunTimer = New Threading.Timer(AddressOf Me.RunTimerTick, Nothing, 0, Threading.Timeout.Infinite)
+        ' solver runs without blocking the UI thread; the state is the UI thread's context.
+        RunTimer = New Threading.Timer(AddressOf Me.RunTimerTick, SynchronizationContext.Current, 0, Threading.Timeout.Infinite)
 
     End Sub
     Private Sub EffectTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EffectTimer.Tick
@@ -45,16 +45,23 @@ Public Class RunningDialog
     End Sub
     Private Sub RunTimerTick(ByVal state As Object)
 
+        Dim rtn As Integer
         Try
-            solvRtn = RunProgram(CallSolverExe, runFileName, ProcessWindowStyle.Hidden, True)
+            rtn = RunProgram(CallSolverExe, runFileName, ProcessWindowStyle.Hidden, True)
         Catch ex As Exception
             ' -10 is recorded when RunProgram throws.
-            solvRtn = -10
+            rtn = -10
         End Try
         runFileName = Nothing
 
-        ' Setting DialogResult closes the modal dialog.
-        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        ' On the UI thread, and only while the dialog is still open (not cancelled), the result is
+        ' recorded and setting DialogResult closes the modal dialog.
+        CType(state, SynchronizationContext).Post(
+            Sub()
+                If Me.DialogResult <> System.Windows.Forms.DialogResult.None Then Return
+                solvRtn = rtn
+                Me.DialogResult = System.Windows.Forms.DialogResult.OK
+            End Sub, Nothing)
     End Sub
 
 

@@ -171,7 +171,8 @@ Friend Module SHAKE3DModule
 					' strArg must be a file path, because its folder becomes the solver's working
 					' directory.
 					.WorkingDirectory = System.IO.Path.GetDirectoryName(strArg)
-					.Arguments = strArg
+					' Quoted, so that a path with spaces reaches the solver as one argument.
+					.Arguments = """" & strArg & """"
 				End With
 				.Start()
 			End If
@@ -181,7 +182,10 @@ Friend Module SHAKE3DModule
 				If .HasExited Then Exit Do
 				ret = .ExitCode
 			Loop
-			Return .ExitCode
+			' The exit code is read before the Process is disposed, which releases its handle.
+			ret = .ExitCode
+			.Dispose()
+			Return ret
 		End With
 	End Function
 

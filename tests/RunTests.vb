@@ -29,11 +29,13 @@ Public Class RunTests
 		Dim b = files(1)
 		IO.File.Delete(b)
 		Process.Start("mkfifo", """" & b & """").WaitForExit()
+		Dim cancelled As RunningDialog = Nothing
 		Dim timer As New Timer With {.Interval = 200}
 		AddHandler timer.Tick,
 			Sub()
 				For Each dlg In Application.OpenForms.OfType(Of RunningDialog).Where(Function(d) d.Visible AndAlso d.TextFileName.Text = b).ToArray()
 					timer.Stop()
+					cancelled = dlg
 					dlg.Cancel_Button.PerformClick()
 				Next
 			End Sub
@@ -43,12 +45,15 @@ Public Class RunTests
 		Assert.Equal({"The run was cancelled."}, texts)
 		Assert.Equal({"OK", "", ""}, Results(form))
 
-		' Let the solver that was left waiting finish, then run again.
+		' The solver that was left waiting ends (its dialog's worker then clears runFileName), and
+		' the cancelled run keeps its status; then run again.
 		IO.File.WriteAllText(b, "x")
 		Dim sw = Stopwatch.StartNew()
-		Do While solvRtn = 200 AndAlso sw.ElapsedMilliseconds < 20000
+		Do While cancelled.runFileName IsNot Nothing AndAlso sw.ElapsedMilliseconds < 20000
 			Threading.Thread.Sleep(100)
 		Loop
+		Application.DoEvents()
+		Assert.Equal(200, solvRtn)
 		IO.File.Delete(b)
 		IO.File.WriteAllText(b, "x")
 		Answer(OK)

@@ -4,8 +4,7 @@
 Module ms3slv
 
 	Function Main(ByVal args As String()) As Integer
-		' The caller does not quote the path, so a path with spaces arrives as several arguments.
-		Dim inputFile As String = String.Join(" ", args)
+		Dim inputFile As String = args(0)
 		If Not System.IO.File.Exists(inputFile) Then Return 500
 		If System.IO.File.ReadAllText(inputFile).Trim() = "" Then Return 1
 		Return 0
