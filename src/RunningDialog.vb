@@ -37,7 +37,7 @@ Public Class RunningDialog
                     .Text = My.Resources.txtRunning
                     cnt = 0
                 Case Else
-                    .Text &= "..."
+                    .Text &= txtDot
                     cnt += 1
             End Select
         End With
