@@ -34,15 +34,13 @@ Friend Module SHAKE3DModule
 		End With
 	End Sub
 	Friend Function GetEncording(ByVal file As String) As System.Text.Encoding
-		Dim code As System.Text.Encoding = System.Text.Encoding.Default
 		Dim myfs As New System.IO.FileStream(file, System.IO.FileMode.Open, System.IO.FileAccess.Read)
 		' An empty file gives a zero-length buffer, since Length - 1 is -1.
 		Dim myfileBytes(myfs.Length - 1) As Byte
 
 		myfs.Read(myfileBytes, 0, myfileBytes.Length)
 		myfs.Close()
-		code = Encording.GetCode(myfileBytes)
-		Return code
+		Return Encording.GetCode(myfileBytes)
 	End Function
 	Friend Function GetItemsFromListFile(ByVal listfile As String) As String()
 		Dim lns() As String
