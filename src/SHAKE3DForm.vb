@@ -304,11 +304,11 @@ RunEnd:
 	''' <summary>
 	''' ボタンの有効・無効を切り替える
 	''' </summary>
-	Private Sub ChangeButtonEnabled(ByVal bln As Boolean, Optional ByVal i As Byte = 0)
+	Private Sub ChangeButtonEnabled(ByVal bln As Boolean, Optional ByVal addButtons As Byte = 0)
 
-		' When i is nonzero, the add buttons are set to the opposite of bln; with the default 0
-		' they are left as they are.
-		If i <> 0 Then
+		' When addButtons is nonzero, the add buttons are set to the opposite of bln; with the default
+		' 0 they are left as they are.
+		If addButtons <> 0 Then
 			ReadListButton.Enabled = Not bln
 			AddFileButton.Enabled = Not bln
 		End If
