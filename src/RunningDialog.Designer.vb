@@ -34,7 +34,6 @@ Partial Class RunningDialog
         'LabelRunning
         '
         resources.ApplyResources(Me.LabelRunning, "LabelRunning")
-        Me.LabelRunning.ImageKey = My.Resources.Resources.strRerun
         Me.LabelRunning.Name = "LabelRunning"
         '
         'TextFileName
@@ -46,13 +45,11 @@ Partial Class RunningDialog
         'LabelFileName
         '
         resources.ApplyResources(Me.LabelFileName, "LabelFileName")
-        Me.LabelFileName.ImageKey = My.Resources.Resources.strRerun
         Me.LabelFileName.Name = "LabelFileName"
         '
         'Cancel_Button
         '
         resources.ApplyResources(Me.Cancel_Button, "Cancel_Button")
-        Me.Cancel_Button.ImageKey = My.Resources.Resources.strRerun
         Me.Cancel_Button.Name = "Cancel_Button"
         Me.Cancel_Button.UseVisualStyleBackColor = True
         '

@@ -64,13 +64,11 @@ Partial Class SHAKE3DForm
         'EndButton
         '
         resources.ApplyResources(Me.EndButton, "EndButton")
-        Me.EndButton.ImageKey = My.Resources.Resources.strSaveListFileTitle
         Me.EndButton.Name = "EndButton"
         '
         'RunButton
         '
         resources.ApplyResources(Me.RunButton, "RunButton")
-        Me.RunButton.ImageKey = My.Resources.Resources.strSaveListFileTitle
         Me.RunButton.Name = "RunButton"
         '
         'InputFileListView
@@ -104,27 +102,23 @@ Partial Class SHAKE3DForm
         '
         resources.ApplyResources(Me.AddFileButton, "AddFileButton")
         Me.AddFileButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.AddFileButton.ImageKey = My.Resources.Resources.strSaveListFileTitle
         Me.AddFileButton.Name = "AddFileButton"
         '
         'ReadListButton
         '
         resources.ApplyResources(Me.ReadListButton, "ReadListButton")
-        Me.ReadListButton.ImageKey = My.Resources.Resources.strSaveListFileTitle
         Me.ReadListButton.Name = "ReadListButton"
         '
         'DelButton
         '
         resources.ApplyResources(Me.DelButton, "DelButton")
         Me.DelButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.DelButton.ImageKey = My.Resources.Resources.strSaveListFileTitle
         Me.DelButton.Name = "DelButton"
         '
         'ClearButton
         '
         resources.ApplyResources(Me.ClearButton, "ClearButton")
         Me.ClearButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.ClearButton.ImageKey = My.Resources.Resources.strSaveListFileTitle
         Me.ClearButton.Name = "ClearButton"
         '
         'MenuStrip1
@@ -138,7 +132,6 @@ Partial Class SHAKE3DForm
         '
         Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddFileToolStripMenuItem, Me.SelectListToolStripMenuItem, Me.ToolStripSeparator1, Me.OutListToolStripMenuItem, Me.ToolStripSeparator2, Me.EndToolStripMenuItem})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
-        Me.FileToolStripMenuItem.ShortcutKeyDisplayString = My.Resources.Resources.strSaveListFileTitle
         resources.ApplyResources(Me.FileToolStripMenuItem, "FileToolStripMenuItem")
         '
         'AddFileToolStripMenuItem
