@@ -19,11 +19,11 @@ Public Class About
         'Read Text from Source
         Dim strAppTitle As String = My.Resources.strAppTitle
         ' strVerIs needs a {0} placeholder, or the version number is left out.
-        Dim strAppDescription As String = String.Format(My.Resources.strVerIs, (My.Application.Info.Version.ToString()))
+        Dim strAppDescription As String = String.Format(My.Resources.strVerIs, My.Application.Info.Version.ToString())
         Dim strAppCopyRight As String = My.Application.Info.Copyright
-        Dim strDeveloper As String = (Space(8) + My.Resources.strFENSABEX)
+        Dim strDeveloper As String = Space(8) + My.Resources.strFENSABEX
         Dim appInfoCmp As String = Nothing
-        Dim Company As String = (Space(8) + "(http://www.devcompany.example)")
+        Dim Company As String = Space(8) + "(http://www.devcompany.example)"
         Me.TextBoxDescription.Text = strAppTitle + vbCrLf + appInfoCmp + vbCrLf + vbCrLf + strAppDescription + vbCrLf + vbCrLf + strAppCopyRight + vbCrLf + vbCrLf + vbCrLf + strDeveloper + vbCrLf + Company
 
     End Sub
